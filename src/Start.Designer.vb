@@ -30,6 +30,8 @@ Partial Class Start
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
         Me.EndToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.NotifyIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
+        ' Mono's NotifyIcon(IContainer) does not add itself to the container.
+        Me.components.Add(Me.NotifyIcon1)
         Me.menuMenu.SuspendLayout()
         Me.SuspendLayout()
         '

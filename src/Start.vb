@@ -57,6 +57,18 @@ Public Class Start
     End Sub
 
     ''' <summary>
+    ''' Mono's menu takes Enter from the box: it closes the menu and clicks the box instead, so a
+    ''' click of the box once the menu has closed saves too.
+    ''' </summary>
+    Private Sub ToolStripTextBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.Click
+
+        If Not menuMenu.Visible Then
+            Call SaveCheckDay()
+        End If
+
+    End Sub
+
+    ''' <summary>
     ''' Only numeric text is saved, and it is persisted before the in-memory value changes.
     ''' </summary>
     Private Sub SaveCheckDay()
