@@ -5,6 +5,14 @@ Imports System.Reflection
 ''' The tray jobs: start, the check days, registering the workbook, and 終了.
 ''' </summary>
 Public Class TrayTests
+    Implements IDisposable
+
+    ''' <summary>The config as it was before each test; the tests that save put it back.</summary>
+    Private ReadOnly configBefore As String = File.ReadAllText(ConfigPath)
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        File.WriteAllText(ConfigPath, configBefore)
+    End Sub
 
     Private Class DropTarget
         Inherits DropArea
@@ -35,15 +43,10 @@ Public Class TrayTests
 
     <Fact>
     Public Sub SavesRewriteTheConfigBesideTheExe()
-        Dim before As String = File.ReadAllText(ConfigPath)
-        Try
-            Common.SaveCheckDay("15")
-            Common.SaveFilePath("/data/schedule.xlsx")
-            Assert.Equal("15", Saved("CheckDay"))
-            Assert.Equal("/data/schedule.xlsx", Saved("SukebanPath"))
-        Finally
-            File.WriteAllText(ConfigPath, before)
-        End Try
+        Common.SaveCheckDay("15")
+        Common.SaveFilePath("/data/schedule.xlsx")
+        Assert.Equal("15", Saved("CheckDay"))
+        Assert.Equal("/data/schedule.xlsx", Saved("SukebanPath"))
     End Sub
 
     <Fact>
@@ -62,18 +65,13 @@ Public Class TrayTests
 
     <Fact>
     Public Sub DragDropRegistersTheFirstPath()
-        Dim before As String = File.ReadAllText(ConfigPath)
         Dim first As String = Path.GetTempFileName()
         Dim drop As New DropTarget
-        Try
-            Dim texts As List(Of String) = Answer(Sub() drop.Drop(Dragged(first, Path.GetTempFileName())))
-            Assert.Equal(first, Common.PstrSukebanPath)
-            Assert.Equal(first, Saved("SukebanPath"))
-            Assert.Equal({"[ " & first & " ] を管理スケ番に設定しました。"}, texts)
-            Assert.True(drop.IsDisposed)
-        Finally
-            File.WriteAllText(ConfigPath, before)
-        End Try
+        Dim texts As List(Of String) = Answer(Sub() drop.Drop(Dragged(first, Path.GetTempFileName())))
+        Assert.Equal(first, Common.PstrSukebanPath)
+        Assert.Equal(first, Saved("SukebanPath"))
+        Assert.Equal({"[ " & first & " ] を管理スケ番に設定しました。"}, texts)
+        Assert.True(drop.IsDisposed)
     End Sub
 
     <Fact>
@@ -95,18 +93,13 @@ Public Class TrayTests
     ''' </summary>
     <Fact>
     Public Sub EnterClickSavesTheCheckDays()
-        Dim before As String = File.ReadAllText(ConfigPath)
         Using start As New Start
-            Try
-                start.Show()
-                start.ToolStripTextBox1.Text = "12"
-                Dim texts As List(Of String) = Answer(Sub() start.ToolStripTextBox1.PerformClick())
-                Assert.Equal({"スケ番のチェック日数を [ 12 ] 日前に設定しました。"}, texts)
-                Assert.Equal(12, Common.PintCheckDay)
-                Assert.Equal("12", Saved("CheckDay"))
-            Finally
-                File.WriteAllText(ConfigPath, before)
-            End Try
+            start.Show()
+            start.ToolStripTextBox1.Text = "12"
+            Dim texts As List(Of String) = Answer(Sub() start.ToolStripTextBox1.PerformClick())
+            Assert.Equal({"スケ番のチェック日数を [ 12 ] 日前に設定しました。"}, texts)
+            Assert.Equal(12, Common.PintCheckDay)
+            Assert.Equal("12", Saved("CheckDay"))
         End Using
     End Sub
 
