@@ -18,7 +18,7 @@ Public Class DispArea
     Private Const SHEET As String = "task"
     Private MstrProjectName As String
     Private MstrText As String
-    Private MstrClipboardText As String
+    Private MstrClipboardText As String = ""
 
     Private Sub DispArea_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim app As Object = CreateObject("Excel.Application")
@@ -73,7 +73,10 @@ Public Class DispArea
                     End If
                     strTmpTop = Trim$(_xlSheet.Cells(intRow, SukebanColumn.Task).value)
 
-                    topNode = New TreeNodeEx(strTmpTop)
+                    ' A top-level row with the same name as the one before goes on with its node.
+                    If topNode Is Nothing OrElse topNode.Text <> strTmpTop Then
+                        topNode = New TreeNodeEx(strTmpTop)
+                    End If
                     ' The empty placeholder makes the check below attach tasks to the top node
                     ' until a sub-level row appears.
                     middleNode = New TreeNodeEx("")
@@ -109,12 +112,13 @@ Public Class DispArea
                             Else
                                 middleNode.Nodes.Add(buttomNode)
                                 If buttomNode.ForeColor = Color.Red Then
-                                    ' The mail body goes into a mailto URL, so line breaks are
-                                    ' written as %0D%0A. The clipboard copy uses real CR LF.
-                                    MstrText = MstrText & "■【重要】" & buttomNode.Text & "%0D%0A%0D%0A"
+                                    ' The mail body goes into a mailto URL, so the task text is escaped
+                                    ' and line breaks are written as %0D%0A. The clipboard copy uses
+                                    ' the plain text and real CR LF.
+                                    MstrText = MstrText & "■【重要】" & Uri.EscapeDataString(buttomNode.Text) & "%0D%0A%0D%0A"
                                     MstrClipboardText = MstrClipboardText & "■【重要】" & buttomNode.Text & vbCrLf & vbCrLf
                                 Else
-                                    MstrText = MstrText & "■" & buttomNode.Text & "%0D%0A%0D%0A"
+                                    MstrText = MstrText & "■" & Uri.EscapeDataString(buttomNode.Text) & "%0D%0A%0D%0A"
                                     MstrClipboardText = MstrClipboardText & "■" & buttomNode.Text & vbCrLf & vbCrLf
                                 End If
                             End If
@@ -179,7 +183,7 @@ Public Class DispArea
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
-            Process.Start("mailto:?&subject=" & MstrProjectName & "　のご連絡" & "&body=" & "%0D%0A%0D%0A%0D%0A－－－－－　スケ番のタスク状況　－－－－－－－－－－－－－－－－－" & "%0D%0A%0D%0A" & MstrText)
+            Process.Start("mailto:?&subject=" & Uri.EscapeDataString(MstrProjectName & "　のご連絡") & "&body=" & "%0D%0A%0D%0A%0D%0A－－－－－　スケ番のタスク状況　－－－－－－－－－－－－－－－－－" & "%0D%0A%0D%0A" & MstrText)
         Catch ex As Exception
             ' The second argument keeps the text on the clipboard after the form closes.
             Clipboard.SetDataObject(MstrClipboardText, True)

@@ -17,6 +17,7 @@ Public Class Start
 
         Dim disparea As New DispArea
         disparea.ShowDialog()
+        disparea.Dispose()
 
     End Sub
 
@@ -69,11 +70,13 @@ Public Class Start
     End Sub
 
     ''' <summary>
-    ''' Only numeric text is saved, and it is persisted before the in-memory value changes.
+    ''' Only a whole number from 0 to 99 is saved, and it is persisted before the in-memory value
+    ''' changes.
     ''' </summary>
     Private Sub SaveCheckDay()
 
-        If Not IsNumeric(ToolStripTextBox1.Text) Then
+        If Not IsNumeric(ToolStripTextBox1.Text) OrElse CDbl(ToolStripTextBox1.Text) < 0 OrElse CDbl(ToolStripTextBox1.Text) > 99 _
+            OrElse CDbl(ToolStripTextBox1.Text) <> Int(CDbl(ToolStripTextBox1.Text)) Then
             MsgBox("0～99で設定してください。")
             Exit Sub
         End If

@@ -66,6 +66,10 @@ Public Class DispAreaTests
             Assert.Equal("■【重要】画面設計(鈴木)(" & CStr(#1/8/2027#) & ")" & vbCrLf & vbCrLf &
                          "■帳票設計(田中)(" & CStr(#1/10/2027#) & ")" & vbCrLf & vbCrLf, Clipboard.GetText())
         End Using
+        Using area As DispArea = Opened(#1/7/2027#)
+            Assert.Single(Answer(Sub() area.Button1.PerformClick()))
+            Assert.Equal("", Clipboard.GetText())
+        End Using
     End Sub
 
     <Fact>

@@ -74,12 +74,15 @@ Public Class TrayTests
         Assert.True(drop.IsDisposed)
     End Sub
 
-    <Fact>
-    Public Sub CheckDaysBoxRefusesNonNumericText()
+    <Theory>
+    <InlineData("ab")>
+    <InlineData("-3")>
+    <InlineData(".5")>
+    Public Sub CheckDaysBoxRefusesAllButWholeNumbersFrom0To99(ByVal text As String)
         Dim before As String = Saved("CheckDay")
         Using start As New Start
             start.Show()
-            start.ToolStripTextBox1.Text = "ab"
+            start.ToolStripTextBox1.Text = text
             Dim onKeyDown As MethodInfo = GetType(ToolStripControlHost).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance)
             Dim texts As List(Of String) = Answer(Sub() onKeyDown.Invoke(start.ToolStripTextBox1, {New KeyEventArgs(Keys.Enter)}))
             Assert.Equal({"0～99で設定してください。"}, texts)
