@@ -14,7 +14,6 @@ Module Common
         Dim xmlDOC As New XmlDocument
         xmlDOC.Load(strPath)
         Dim nod As XmlNode
-        Dim root As XmlNode = xmlDOC.Item("configuration").Item("appSettings")
         ' Only existing add entries with this key change; if none matches, the file is saved
         ' unchanged and no entry is created.
         For Each nod In xmlDOC.Item("configuration").Item("appSettings")
@@ -34,7 +33,6 @@ Module Common
         Dim xmlDOC As New XmlDocument
         xmlDOC.Load(strPath)
         Dim nod As XmlNode
-        Dim root As XmlNode = xmlDOC.Item("configuration").Item("appSettings")
         For Each nod In xmlDOC.Item("configuration").Item("appSettings")
             If nod.Name = "add" AndAlso nod.Attributes.GetNamedItem("key").Value = "CheckDay" Then
                 nod.Attributes.GetNamedItem("value").Value = _value

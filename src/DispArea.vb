@@ -41,7 +41,6 @@ Public Class DispArea
         Dim strTmpTop As String = ""
         Dim strTmpMiddle As String = ""
         Dim strTmpButtom As String = ""
-        Dim strToolTip As String = ""
         ' Rows 1 to 3 are header rows, and row 1, column 1 holds the project name.
         Dim intRow As Integer = 4
         Dim bolAddNode As Boolean = False
